@@ -7,8 +7,12 @@ PG=/usr/lib/postgresql/15/bin
 PGDATA="$ROOT/.pgdata"
 export MONO_IOMAP=all
 
+RUN="$ROOT/.run"
+
 build() {
     dotnet build src/App.vbproj -nologo -v q
+    dotnet build stubs/Stubs.vbproj -nologo -v q
+    (cd src && npm install --no-audit --no-fund --silent)
 }
 
 # Starts the cluster on 127.0.0.1:5433; makes it and the database from src/Database/schema.sql on first use.
@@ -27,6 +31,50 @@ start_db() {
     fi
 }
 
+# Serves src/ with fastcgi-mono-server4 behind nginx on http://127.0.0.1:8080/ (stubs/ at /stubs/).
+start_site() {
+    mkdir -p "$RUN/tmp"
+    cat > "$RUN/nginx.conf" <<CONF
+daemon off;
+user root;
+pid $RUN/nginx.pid;
+error_log $RUN/nginx.log;
+events {}
+http {
+    include /etc/nginx/mime.types;
+    access_log off;
+    client_body_temp_path $RUN/tmp;
+    fastcgi_temp_path $RUN/tmp;
+    proxy_temp_path $RUN/tmp;
+    uwsgi_temp_path $RUN/tmp;
+    scgi_temp_path $RUN/tmp;
+    server {
+        listen 127.0.0.1:8080;
+        root $ROOT/src;
+        location /stubs/ { alias $ROOT/stubs/; }
+        location / {
+            fastcgi_pass 127.0.0.1:9000;
+            include /etc/nginx/fastcgi_params;
+            fastcgi_param PATH_INFO "";
+            fastcgi_param SCRIPT_FILENAME \$document_root\$fastcgi_script_name;
+        }
+    }
+}
+CONF
+    fastcgi-mono-server4 /applications=/:"$ROOT/src/" /socket=tcp:127.0.0.1:9000 > "$RUN/fastcgi.log" 2>&1 &
+    MONO_PID=$!
+    nginx -c "$RUN/nginx.conf" &
+    NGINX_PID=$!
+    for _ in $(seq 60); do
+        curl -s -o /dev/null http://127.0.0.1:8080/Login.aspx && return 0
+        sleep 1
+    done
+    echo "the site did not start: see $RUN/" >&2
+    return 1
+}
+
 stop_all() {
+    [ -n "${NGINX_PID:-}" ] && kill "$NGINX_PID" 2>/dev/null || true
+    [ -n "${MONO_PID:-}" ] && kill "$MONO_PID" 2>/dev/null || true
     runuser -u postgres -- "$PG/pg_ctl" -D "$PGDATA" -m fast stop >/dev/null || true
 }
