@@ -103,7 +103,7 @@ Partial Class PharmacyStore_PendingRequest
             divtotal.InnerText = dtfillGrid.Rows.Count
         Catch ex As Exception
             _genFun.AddToLogFile("Method : " & System.Reflection.MethodBase.GetCurrentMethod().Name & " , " & "Exception: " & ex.Message & " Exception Path : " & HttpContext.Current.Request.RawUrl, ex, "", "")
-            _genFun.RunScript(Me, "showerror('Error','Failed to load list');", True)
+            _genFun.RunScript(Me, "ShowError('Error','Failed to load list');", True)
 
         Finally
 

@@ -59,10 +59,10 @@ Public Class DomainTests
 
     <Fact>
     Public Sub RightsAreTheUsersOwnInTheModule()
-        TestData.Query("INSERT INTO user_menu_right VALUES ('TSTH', 'TSTU', 'PS', 'ALLOW_CANCEL_PENDING_REQUESTION'), ('TSTH', 'TSTU2', 'OP', 'ALLOW_CANCEL_PENDING_REQUESTION')")
+        TestData.Query("INSERT INTO user_menu_right VALUES ('TSTH', 'TSTR1', 'PS', 'ALLOW_CANCEL_PENDING_REQUESTION'), ('TSTH', 'TSTR2', 'OP', 'ALLOW_CANCEL_PENDING_REQUESTION')")
         Dim menu As New MenuBLL
-        Assert.Single(menu.GetUserMenuData("TSTH", "TSTU", "Test User", "PS", "S", "").Rows)
-        Assert.Empty(menu.GetUserMenuData("TSTH", "TSTU2", "Test User", "PS", "S", "").Rows)
+        Assert.Single(menu.GetUserMenuData("TSTH", "TSTR1", "Test User", "PS", "S", "").Rows)
+        Assert.Empty(menu.GetUserMenuData("TSTH", "TSTR2", "Test User", "PS", "S", "").Rows)
     End Sub
 
     <Fact>
