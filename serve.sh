@@ -15,7 +15,8 @@ build() {
     (cd src && npm install --no-audit --no-fund --silent)
 }
 
-# Starts the cluster on 127.0.0.1:5433; makes it and the database from src/Database/schema.sql on first use.
+# Starts the cluster on 127.0.0.1:5433; makes it and the database from src/Database/schema.sql on
+# first use, with the rows of sample.sql for a first start.
 start_db() {
     if [ ! -d "$PGDATA" ]; then
         mkdir -p "$PGDATA" && chown postgres: "$PGDATA"
@@ -27,7 +28,8 @@ start_db() {
     if [ -n "${fresh:-}" ]; then
         psql -q -h 127.0.0.1 -p 5433 -U postgres -c "CREATE ROLE pharmacy LOGIN PASSWORD 'pharmacy'" \
             -c "CREATE DATABASE pharmacystore OWNER pharmacy"
-        psql -q -h 127.0.0.1 -p 5433 -U pharmacy -d pharmacystore -v ON_ERROR_STOP=1 -f src/Database/schema.sql
+        psql -q -h 127.0.0.1 -p 5433 -U pharmacy -d pharmacystore -v ON_ERROR_STOP=1 \
+            -f src/Database/schema.sql -f src/Database/sample.sql
     fi
 }
 

@@ -25,7 +25,7 @@ Public Class LoginStub
             Return
         End If
         context.Response.ContentType = "text/html"
-        context.Response.Write("<!DOCTYPE html><html><head><title>Sign in (stand-in)</title></head><body><form method=""post"">")
+        context.Response.Write("<!DOCTYPE html><html><head><title>Sign in (stand-in)</title><link rel=""icon"" href=""data:,"" /></head><body><form method=""post"">")
         For Each field As String In Fields
             context.Response.Write(String.Format("<p><label>{0} <input name=""{0}"" /></label></p>", field))
         Next
