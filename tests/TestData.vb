@@ -1,4 +1,4 @@
-Imports System.Configuration
+Imports Cylaza.Mediware.CAS.Domain
 Imports Npgsql
 
 ''' <summary>
@@ -7,19 +7,9 @@ Imports Npgsql
 Public Class TestData
     Implements IDisposable
 
+    ''' <summary>Runs the SQL through the domain layer's own connection, the values as @p0, @p1, ...</summary>
     Public Shared Function Query(ByVal sql As String, ByVal ParamArray values As Object()) As DataTable
-        Dim table As New DataTable
-        Using connection As New NpgsqlConnection(ConfigurationManager.ConnectionStrings("PharmacyStore").ConnectionString)
-            Using command As New NpgsqlCommand(sql, connection)
-                For i As Integer = 0 To values.Length - 1
-                    command.Parameters.AddWithValue("p" & i, values(i))
-                Next
-                Using adapter As New NpgsqlDataAdapter(command)
-                    adapter.Fill(table)
-                End Using
-            End Using
-        End Using
-        Return table
+        Return Fill(sql, values.Select(Function(value, i) New NpgsqlParameter("p" & i, value)).ToArray())
     End Function
 
     ''' <summary>Adds a request from TSTO to the counter and returns its SRC_SLNO.</summary>
