@@ -15,8 +15,9 @@ Public Class BrowserTests
         options.SetLoggingPreference(LogType.Browser, LogLevel.All)
         Dim driver As New ChromeDriver(ChromeDriverService.CreateDefaultService("/usr/bin", "chromedriver"), options)
         driver.Navigate().GoToUrl("http://127.0.0.1:8080/" & Site.Page)
-        For Each field In {"UserCode", user, "UserName", "Test User", "HoCode", "TSTH", "StoreCounter", "TSTS"}.Select(Function(v, i) New With {v, i}).Where(Function(x) x.i Mod 2 = 0)
-            driver.FindElement(By.Name(field.v)).SendKeys({"UserCode", user, "UserName", "Test User", "HoCode", "TSTH", "StoreCounter", "TSTS"}(field.i + 1))
+        Dim fields As String() = {"UserCode", user, "UserName", "Test User", "HoCode", "TSTH", "StoreCounter", "TSTS"}
+        For i As Integer = 0 To fields.Length - 1 Step 2
+            driver.FindElement(By.Name(fields(i))).SendKeys(fields(i + 1))
         Next
         driver.FindElement(By.CssSelector("input[type=submit]")).Click()
         Return driver
@@ -62,7 +63,6 @@ Public Class BrowserTests
             driver.FindElement(By.CssSelector("[id$=btnShow]")).Click()
             WaitFor(driver, Function(d) Docs(d) = "TSTB2")
             driver.FindElement(By.CssSelector("[id$=txtItemSearch]")).Clear()
-            driver.FindElement(By.CssSelector("[id$=txtItemSearch]")).SendKeys(Keys.Backspace)
             driver.FindElement(By.CssSelector("[id$=btnShow]")).Click()
             WaitFor(driver, Function(d) Docs(d) = "TSTB1,TSTB2,TSTB3")
 

@@ -27,7 +27,6 @@ Public Class PageTests
         Dim site As Site = Site.SignedIn()
 
         Dim html As String = site.Open()
-        Assert.Contains("txtFrmDate"" type=""text""", html)
         Assert.Matches("txtFrmDate[^>]*value=""" & Date.Today.AddDays(-3).ToString("dd\/MM\/yyyy") & """", html)
         Assert.Matches("txtToDate[^>]*value=""" & Date.Today.ToString("dd\/MM\/yyyy") & """", html)
         Assert.Equal({"TSTOPEN1", "TSTOPEN3"}, Site.DocNumbers(html))

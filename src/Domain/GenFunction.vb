@@ -11,7 +11,7 @@ Namespace Cylaza.Mediware.CAS.Domain
         ''' </summary>
         Public Sub CheckSession()
             Dim context As HttpContext = HttpContext.Current
-            If context.Session Is Nothing OrElse context.Session("UserCode") Is Nothing Then
+            If context.Session("UserCode") Is Nothing Then
                 context.Response.Redirect("~/Login.aspx?ReturnUrl=" & HttpUtility.UrlEncode(context.Request.RawUrl))
             End If
         End Sub
