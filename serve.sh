@@ -5,8 +5,6 @@ cd "$(dirname "${BASH_SOURCE[0]}")"
 ROOT=$(pwd)
 PG=/usr/lib/postgresql/15/bin
 PGDATA="$ROOT/.pgdata"
-export MONO_IOMAP=all
-
 RUN="$ROOT/.run"
 
 build() {
