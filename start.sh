@@ -4,6 +4,7 @@
 build
 start_db
 trap stop_all EXIT
+trap "exit 130" INT TERM
 start_site
 echo "Pending Requests: http://127.0.0.1:8080/PharmacyStore/PendingRequest.aspx (Ctrl-C stops)"
 wait
