@@ -1,5 +1,6 @@
 Imports System.Net
 Imports System.Net.Http
+Imports System.Text.RegularExpressions
 
 ''' <summary>
 ''' The page's jobs over HTTP, signed in through the sign-in stand-in as user TSTU at counter TSTS.
@@ -99,6 +100,8 @@ Public Class PageTests
         Dim site As Site = Site.SignedIn("TSTS2")
         Dim html As String = site.PostBack(site.Open(), Values("txtFrmDate", "01/08/2018", "txtToDate", "01/08/2018", "btnCounterChange", "TSTS2"))
         Assert.Equal({"TSTCOUNTER"}, Site.DocNumbers(html))
+        ' Page_Load fills the list on every postback; the changed counter fills it once more (ServerChange).
+        Assert.Equal(2, Regex.Matches(html, Regex.Escape("$('.Total').addClass('SummaryActive');")).Count)
     End Sub
 
     <Fact>
