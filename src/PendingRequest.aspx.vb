@@ -140,8 +140,12 @@ Partial Class PharmacyStore_PendingRequest
         Dim str, strmsg1 As String
         str = Trim(slno)
         slno = str.TrimEnd(New [Char]() {","c})
+        Dim objmenu As New MenuBLL
+        If objmenu.GetUserMenuData(HttpContext.Current.Session("HoCode"), HttpContext.Current.Session("UserCode"), HttpContext.Current.Session("UserName"), "PS", "S", "").Select("CMENU_UNIQUEID='ALLOW_CANCEL_PENDING_REQUESTION'").Count = 0 Then
+            Throw New Exception("You have no right to cancel pending requests")
+        End If
         strmsg1 = ObjStore.canceldata(slno, HttpContext.Current.Session("UserCode"), cancelreason)
-        Return "Success"
+        Return strmsg1
     End Function
     <WebMethod()>
     Public Shared Function GetRemarks(ByVal srslno As String) As RemarksList()

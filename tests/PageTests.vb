@@ -77,14 +77,19 @@ Public Class PageTests
         Dim one As Integer = TestData.AddRequest("TSTS", #7/1/2018#, "TSTCAN1")
         Dim two As Integer = TestData.AddRequest("TSTS", #7/1/2018#, "TSTCAN2")
         TestData.AddItem(one, "TSTI1", 10, 0)
-        Dim site As Site = Site.SignedIn()
+        TestData.Query("INSERT INTO user_menu_right VALUES ('TSTH', 'TSTC', 'PS', 'ALLOW_CANCEL_PENDING_REQUESTION')")
+        Dim site As Site = Site.SignedIn(user:="TSTC")
+        Dim cancel As String = "{""slno"":""" & one & "," & two & ","",""cancelreason"":""Not needed""}"
 
         Assert.Matches("""Item"":""Test Paracetamol"",""ReqQty"":""10"",""Remarks"":""urgent"",""AppStatus"":""""", site.CallMethod("GetRemarks", "{""srslno"":""" & one & """}"))
-        Assert.Equal("{""d"":""Success""}", site.CallMethod("cancelclk", "{""slno"":""" & one & "," & two & ","",""cancelreason"":""Not needed""}"))
+        ' A user without the right who calls the page method directly cancels nothing.
+        Assert.Contains("You have no right to cancel pending requests", Site.SignedIn(user:="TSTU2").CallMethod("cancelclk", cancel))
+        Assert.Equal("0 0 0 2 2", Site.Counts(Search(site, "01/07/2018", "01/07/2018")))
+        Assert.Equal("{""d"":""2 request(s) cancelled""}", site.CallMethod("cancelclk", cancel))
         Dim html As String = Search(site, "01/07/2018", "01/07/2018")
         Assert.Equal("0 2 0 2 2", Site.Counts(html))
         Assert.Matches("(?s)title=""Cancelled"" class=""cancel Legend LGShadow"" style='display:block;.*title=""Cancelled"" class=""cancel Legend LGShadow"" style='display:block;", html)
-        Assert.Equal("TSTU|Not needed", String.Join("|", TestData.Query("SELECT src_cancelby, src_cancelreason FROM store_request WHERE src_slno = @p0", two).Rows(0).ItemArray))
+        Assert.Equal("TSTC|Not needed", String.Join("|", TestData.Query("SELECT src_cancelby, src_cancelreason FROM store_request WHERE src_slno = @p0", two).Rows(0).ItemArray))
     End Sub
 
     <Fact>
