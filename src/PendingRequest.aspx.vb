@@ -41,7 +41,7 @@ Partial Class PharmacyStore_PendingRequest
         Dim _datafrmDate, _datatoDate As DateTime
         Try
 
-            Dim dtfillGrid As New DataTable
+            Dim dtfillGrid As DataTable
             If _genFun.ConvertToDate(txtFrmDate.Value.Trim, _datafrmDate, "dd/MM/yyyy") = False Then Throw New Exception("invalid from date")
             If _genFun.ConvertToDate(txtToDate.Value.Trim, _datatoDate, "dd/MM/yyyy") = False Then Throw New Exception("invalid to date")
             If _datatoDate < _datafrmDate Then
@@ -137,15 +137,12 @@ Partial Class PharmacyStore_PendingRequest
     <WebMethod()>
     Public Shared Function cancelclk(slno As String, cancelreason As String) As String
         Dim ObjStore As New PendingRequestBLL
-        Dim str, strmsg1 As String
-        str = Trim(slno)
-        slno = str.TrimEnd(New [Char]() {","c})
+        slno = Trim(slno).TrimEnd(","c)
         Dim objmenu As New MenuBLL
         If objmenu.GetUserMenuData(HttpContext.Current.Session("HoCode"), HttpContext.Current.Session("UserCode"), HttpContext.Current.Session("UserName"), "PS", "S", "").Select("CMENU_UNIQUEID='ALLOW_CANCEL_PENDING_REQUESTION'").Count = 0 Then
             Throw New Exception("You have no right to cancel pending requests")
         End If
-        strmsg1 = ObjStore.canceldata(slno, HttpContext.Current.Session("UserCode"), cancelreason)
-        Return strmsg1
+        Return ObjStore.canceldata(slno, HttpContext.Current.Session("UserCode"), cancelreason)
     End Function
     <WebMethod()>
     Public Shared Function GetRemarks(ByVal srslno As String) As RemarksList()
@@ -154,10 +151,8 @@ Partial Class PharmacyStore_PendingRequest
         Dim remarkList As List(Of RemarksList) = New List(Of RemarksList)
         Try
 
-            Dim counter As Integer = 0
-            Dim dtData As New DataTable
             Dim ObjStore As New PendingRequestBLL
-            dtData = ObjStore.GetRequistionItemRemarks(srslno)
+            Dim dtData As DataTable = ObjStore.GetRequistionItemRemarks(srslno)
             If dtData.Rows.Count > 0 Then
                 For Each dr As DataRow In dtData.Rows
                     Dim remarks As New RemarksList
@@ -221,8 +216,7 @@ Partial Class PharmacyStore_PendingRequest
 
     Private Sub LoadRights()
         Dim objmenu As New MenuBLL
-        Dim dtDynUserRights As New DataTable
-        dtDynUserRights = objmenu.GetUserMenuData(Session("HoCode"), Session("UserCode"), Session("UserName"), "PS", "S", "")
+        Dim dtDynUserRights As DataTable = objmenu.GetUserMenuData(Session("HoCode"), Session("UserCode"), Session("UserName"), "PS", "S", "")
         If dtDynUserRights.Select("CMENU_UNIQUEID='ALLOW_CANCEL_PENDING_REQUESTION'").Count > 0 Then
             _genFun.RunScript(Me, "$('#CloseButton').show()", True)
         Else
