@@ -1,5 +1,3 @@
-Imports System.Web
-
 ''' <summary>
 ''' Every property starts as Nothing until set, and any string value is accepted unchanged.
 ''' </summary>
