@@ -9,8 +9,7 @@ Partial Class PharmacyStore_PendingRequest
     Implements System.Web.SessionState.IRequiresSessionState
     Dim _genFun As New GenFunction
     Protected Sub Page_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
-        Dim objgenfun As New GenFunction
-        objgenfun.CheckSession()
+        _genFun.CheckSession()
         Try
             If Not (Page.IsPostBack) Then
                 Dim ObjStore As New PharmacyStoreBLL
@@ -128,7 +127,6 @@ Partial Class PharmacyStore_PendingRequest
             End If
 
         Catch ex As Exception
-            Dim _genFun As New GenFunction
             _genFun.AddToLogFile("Method : " & System.Reflection.MethodBase.GetCurrentMethod().Name & " , " & "Exception: " & ex.Message & " Exception Path : " & HttpContext.Current.Request.RawUrl, ex, "", "")
 
         End Try
@@ -202,11 +200,10 @@ Partial Class PharmacyStore_PendingRequest
         If IsDBNull(ObjDate) Then
             Return ""
         Else
-            Dim objgenfun As New GenFunction
             If sFulldate = "Y" Then
-                Return objgenfun.GetDateString(ObjDate, "dd/MM/yyyy hh:mm:ss tt")
+                Return _genFun.GetDateString(ObjDate, "dd/MM/yyyy hh:mm:ss tt")
             Else
-                Return objgenfun.GetDateString(ObjDate, "dd/MM/yyyy")
+                Return _genFun.GetDateString(ObjDate, "dd/MM/yyyy")
             End If
         End If
     End Function
