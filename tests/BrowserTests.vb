@@ -20,6 +20,7 @@ Public Class BrowserTests
             driver.FindElement(By.Name(fields(i))).SendKeys(fields(i + 1))
         Next
         driver.FindElement(By.CssSelector("input[type=submit]")).Click()
+        WaitFor(driver, Function(d) d.FindElements(By.CssSelector("[id$=divtotal]")).Any())
         Return driver
     End Function
 
@@ -90,7 +91,6 @@ Public Class BrowserTests
     <Fact>
     Public Sub HidesTheCancelButtonFromAUserWithoutTheRight()
         Using driver As ChromeDriver = Browser("TSTB2")
-            WaitFor(driver, Function(d) d.FindElements(By.CssSelector("[id$=divtotal]")).Any())
             Assert.False(driver.FindElement(By.Id("CloseButton")).Displayed)
         End Using
     End Sub
