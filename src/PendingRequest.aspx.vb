@@ -136,8 +136,7 @@ Partial Class PharmacyStore_PendingRequest
     Public Shared Function cancelclk(slno As String, cancelreason As String) As String
         Dim ObjStore As New PendingRequestBLL
         slno = Trim(slno).TrimEnd(","c)
-        Dim objmenu As New MenuBLL
-        If objmenu.GetUserMenuData(HttpContext.Current.Session("HoCode"), HttpContext.Current.Session("UserCode"), HttpContext.Current.Session("UserName"), "PS", "S", "").Select("CMENU_UNIQUEID='ALLOW_CANCEL_PENDING_REQUESTION'").Count = 0 Then
+        If Not HasCancelRight() Then
             Throw New Exception("You have no right to cancel pending requests")
         End If
         Return ObjStore.canceldata(slno, HttpContext.Current.Session("UserCode"), cancelreason)
@@ -211,10 +210,14 @@ Partial Class PharmacyStore_PendingRequest
         FillRepeater()
     End Sub
 
-    Private Sub LoadRights()
+    Private Shared Function HasCancelRight() As Boolean
         Dim objmenu As New MenuBLL
-        Dim dtDynUserRights As DataTable = objmenu.GetUserMenuData(Session("HoCode"), Session("UserCode"), Session("UserName"), "PS", "S", "")
-        If dtDynUserRights.Select("CMENU_UNIQUEID='ALLOW_CANCEL_PENDING_REQUESTION'").Count > 0 Then
+        Dim dtDynUserRights As DataTable = objmenu.GetUserMenuData(HttpContext.Current.Session("HoCode"), HttpContext.Current.Session("UserCode"), HttpContext.Current.Session("UserName"), "PS", "S", "")
+        Return dtDynUserRights.Select("CMENU_UNIQUEID='ALLOW_CANCEL_PENDING_REQUESTION'").Count > 0
+    End Function
+
+    Private Sub LoadRights()
+        If HasCancelRight() Then
             _genFun.RunScript(Me, "$('#CloseButton').show()", True)
         Else
             _genFun.RunScript(Me, "$('#CloseButton').hide()", True)
